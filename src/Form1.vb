@@ -1,0 +1,272 @@
+Imports SpeechLib
+Imports Microsoft.Win32
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuthorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutCipherPadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton15 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BoldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItalicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnderlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegularToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShortcutsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        Dim a As String
+        ' FormClosed runs after the form has closed, so the close cannot be stopped from here and
+        ' the prompt offers only Yes or No.
+        If MsgBox("Do you want to save ", MsgBoxStyle.YesNo, "CipherPad 2009") = MsgBoxResult.Yes Then
+            SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
+            If SaveFileDialog1.ShowDialog = DialogResult.OK Then
+                a = SaveFileDialog1.FileName
+                ' RichText is written whatever filter is chosen, so a .txt name still gets RTF
+                ' markup.
+                RichTextBox1.SaveFile(a, RichTextBoxStreamType.RichText)
+
+            End If
+        End If
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim voice As New SpVoice
+        ' SVSFDefault speaks synchronously, so each Speak call blocks the UI thread until the
+        ' phrase ends.
+        voice.Speak("WELCOME TO CIPHERPAD 2009", SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub NewToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem1.Click
+        Dim voice As New SpVoice
+        voice.Speak("NEW", SpeechVoiceSpeakFlags.SVSFDefault)
+
+        Dim a As String
+        ' Only Yes saves. No and Cancel both reach the Else branch and clear the text.
+        If MsgBox("Do you want to save", MsgBoxStyle.YesNoCancel, "CipherPad 2009") = MsgBoxResult.Yes Then
+            SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
+
+            If SaveFileDialog1.ShowDialog = DialogResult.OK Then
+                a = SaveFileDialog1.FileName
+                ' PlainText drops all formatting, whatever extension is picked.
+                RichTextBox1.SaveFile(a, RichTextBoxStreamType.PlainText)
+
+            End If
+            ' The text is cleared even when the save dialog is cancelled.
+            RichTextBox1.BackColor = Color.White
+            RichTextBox1.Clear()
+        Else
+
+            RichTextBox1.BackColor = Color.White
+            RichTextBox1.Clear()
+        End If
+    End Sub
+
+    Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem1.Click
+        RichTextBox1.Undo()
+
+    End Sub
+
+    Private Sub RedoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem1.Click
+        RichTextBox1.Redo()
+    End Sub
+
+    Private Sub CutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem1.Click
+        RichTextBox1.Cut()
+        Dim voice As New SpVoice
+        voice.Speak("CUT", SpeechVoiceSpeakFlags.SVSFDefault)
+
+    End Sub
+
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+        RichTextBox1.Copy()
+        Dim voice As New SpVoice
+        voice.Speak("COPY", SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
+        RichTextBox1.Paste()
+        Dim voice As New SpVoice
+        voice.Speak("PASTE", SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
+        Dim voice As New SpVoice
+        ' Because speech blocks, the selection appears only after the phrase ends.
+        voice.Speak("SELECT ALL", SpeechVoiceSpeakFlags.SVSFDefault)
+        RichTextBox1.SelectAll()
+    End Sub
+
+    Private Sub FindToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindToolStripMenuItem.Click
+        Dim voice As New SpVoice
+        voice.Speak("FIND", SpeechVoiceSpeakFlags.SVSFDefault)
+        Dim a As String
+        a = InputBox("Enter String To Find")
+        ' Find(String) searches from the start and selects the match, so repeating a search lands
+        ' on the same first hit. The returned index, which is -1 when nothing is found, is not
+        ' checked.
+        RichTextBox1.Find(a)
+    End Sub
+
+    Private Sub SpeakAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim voice As New SpVoice
+        ' A long document keeps the window unresponsive until the reading finishes.
+        voice.Speak(RichTextBox1.Text, SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub SpeakSelectedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim voice As New SpVoice
+        voice.Speak(RichTextBox1.SelectedText, SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub CustomizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeToolStripMenuItem.Click
+        Dim voice As New SpVoice
+        voice.Speak("CHANGE FONT", SpeechVoiceSpeakFlags.SVSFDefault)
+        FontDialog1.ShowDialog()
+        ' The dialog result is not checked, so Cancel still applies the dialog's current font.
+        RichTextBox1.SelectionFont = FontDialog1.Font
+
+    End Sub
+
+    Private Sub OpenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem1.Click
+
+    End Sub
+
+    Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
+
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim voice As New SpVoice
+        voice.Speak("OPEN", SpeechVoiceSpeakFlags.SVSFDefault)
+        Dim b As String
+        OpenFileDialog1.Filter = "word files|*.rtf|text files|*.txt|allfiles|*.*"
+        If OpenFileDialog1.ShowDialog = DialogResult.OK Then
+            ' The open dialog runs first, so the new file is picked before the old one is saved.
+            ' Answering Yes and then cancelling the save dialog loads nothing.
+            If MsgBox("Do you want to save previous file ", MsgBoxStyle.YesNo, "CipherPad 2009") = MsgBoxResult.Yes Then
+                SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
+                If SaveFileDialog1.ShowDialog = DialogResult.OK Then
+                    Dim a As String
+                    a = SaveFileDialog1.FileName
+                    RichTextBox1.SaveFile(a, RichTextBoxStreamType.PlainText)
+                    b = OpenFileDialog1.FileName
+                    ' Both the save and the load use PlainText, so formatting is dropped and an
+                    ' .rtf file shows its raw markup.
+                    RichTextBox1.LoadFile(b, RichTextBoxStreamType.PlainText)
+
+                End If
+            Else
+                b = OpenFileDialog1.FileName
+                RichTextBox1.LoadFile(b, RichTextBoxStreamType.PlainText)
+            End If
+        End If
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim choice As New SpVoice
+        choice.Speak("SAVE", SpeechVoiceSpeakFlags.SVSFDefault)
+        Dim x As String
+        SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
+        If SaveFileDialog1.ShowDialog = DialogResult.OK Then
+            x = SaveFileDialog1.FileName
+            ' RichText is written whatever filter is chosen, so a .txt name still gets RTF markup.
+            RichTextBox1.SaveFile(x, RichTextBoxStreamType.RichText)
+
+        End If
+    End Sub
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RichTextBox1.Cut()
+        Dim voice As New SpVoice
+        voice.Speak("CUT", SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RichTextBox1.Copy()
+        Dim voice As New SpVoice
+        voice.Speak("COPY", SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RichTextBox1.Paste()
+        Dim voice As New SpVoice
+        voice.Speak("PASTE", SpeechVoiceSpeakFlags.SVSFDefault)
+
+    End Sub
+
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RichTextBox1.Undo()
+
+    End Sub
+
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RichTextBox1.Redo()
+    End Sub
+
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' flg is one form-wide toggle, not tied to the selection, so the spoken word follows how
+        ' many times the button was clicked rather than the style of the selected text. flg1 does
+        ' the same for italic.
+        If flg = 0 Then
+
+            Dim voice As New SpVoice
+            voice.Speak("BOLD", SpeechVoiceSpeakFlags.SVSFDefault)
+            ' New Font(prototype, style) replaces the whole style, so turning bold on drops italic
+            ' and underline. SelectionFont is Nothing when the selection spans more than one font.
+            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Bold)
+            flg = 1
+
+        Else
+            Dim voice As New SpVoice
+            voice.Speak("REGULAR", SpeechVoiceSpeakFlags.SVSFDefault)
+            ' Regular clears italic as well as bold, but flg1 is left unchanged.
+            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Regular)
+            flg = 0
+
+        End If
+    End Sub
+
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If flg1 = 0 Then
+
+            Dim voice As New SpVoice
+            voice.Speak("ITALIC", SpeechVoiceSpeakFlags.SVSFDefault)
+            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Italic)
+            flg1 = 1
+
+        Else
+            Dim voice As New SpVoice
+            voice.Speak("REGULAR", SpeechVoiceSpeakFlags.SVSFDefault)
+            ' Regular clears bold as well, but flg is left unchanged.
+            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Regular)
+            flg1 = 0
+
+        End If
+    End Sub
+
+End Class
