@@ -52,7 +52,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim voice As New SpVoice
         ' SVSFDefault speaks synchronously, so each Speak call blocks the UI thread until the
         ' phrase ends.

@@ -1,0 +1,3 @@
+Public Class Shortcuts
+
+End Class
