@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' Underline. All eight Checked/Unchecked combinations are listed, so each yields exactly one
     ''' style. If any button is Indeterminate, no branch matches and the font stays as it is.
     ''' </summary>
-    Sub fontsytle()
+    Sub fontsytle() Handles ToolStripButton10.Click
         If ToolStripButton8.CheckState = CheckState.Checked And ToolStripButton9.CheckState = CheckState.Unchecked And ToolStripButton10.CheckState = CheckState.Unchecked Then
             ' Name and size come from the selection's font, but the style is applied to the whole
             ' box through Font, not SelectionFont.
@@ -54,8 +54,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Toggles Bold while keeping Italic and Underline. Style is matched by exact value, so Bold Or
-    ''' Italic, and any style with Strikeout, fall through and leave the font unchanged.
+    ''' Toggles Bold while keeping Italic and Underline. Style is matched by exact value, so any
+    ''' style with Strikeout falls through and leaves the font unchanged.
     ''' </summary>
     Private Sub BoldToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoldToolStripMenuItem.Click
         If Me.RichTextBox1.Font.Style = FontStyle.Regular Then
@@ -69,7 +69,7 @@ Partial Public Class Form1
 
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Underline Then
             RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Underline)
-        ElseIf Me.RichTextBox1.Font.Style = FontStyle.Regular Then
+        ElseIf Me.RichTextBox1.Font.Style = (FontStyle.Bold Or FontStyle.Italic) Then
             RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic)
         ElseIf Me.RichTextBox1.Font.Style = (FontStyle.Italic Or FontStyle.Underline) Then
             RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
@@ -142,34 +142,64 @@ Partial Public Class Form1
     ''' SVSFDefault speaks synchronously, so the UI thread waits until the phrase ends. A new voice
     ''' is created on every click.
     ''' </summary>
-    Private Sub MarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarToolStripMenuItem.Click
         Dim OBJSpeech As New SpeechLib.SpVoice
         OBJSpeech.Speak("Translator", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
+        Form2.Show()
     End Sub
 
-    Private Sub InsertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InsertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem.Click
         ' Synchronous speech: the form does not respond until "Insert" has been spoken.
         Dim OBJSpeech As New SpeechLib.SpVoice
         OBJSpeech.Speak("Insert", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
 
     End Sub
 
-    Private Sub MailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MailToolStripMenuItem.Click
         ' Synchronous speech: the form does not respond until "Mail" has been spoken.
         Dim OBJSpeech As New SpeechLib.SpVoice
         OBJSpeech.Speak("Mail", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
     End Sub
 
-    Private Sub ConvertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConvertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConvertToolStripMenuItem.Click
         ' Synchronous speech: the form does not respond until the phrase has been spoken.
         Dim OBJSpeech As New SpeechLib.SpVoice
         OBJSpeech.Speak("Convert to Decrypt", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
+        Decrypt.Show()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' Synchronous speech: the form does not respond until "About" has been spoken.
         Dim OBJSpeech As New SpeechLib.SpVoice
         OBJSpeech.Speak("About", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+        Dim OBJSpeech As New SpeechLib.SpVoice
+        OBJSpeech.Speak("Help", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
+    End Sub
+
+    Private Sub AuthorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AuthorToolStripMenuItem.Click
+        MsgBox(My.Application.Info.CompanyName & vbCrLf & My.Application.Info.Copyright, MsgBoxStyle.Information, My.Application.Info.Title)
+    End Sub
+
+    Private Sub AboutCipherPadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutCipherPadToolStripMenuItem.Click
+        MsgBox(My.Application.Info.ProductName & " " & My.Application.Info.Version.ToString, MsgBoxStyle.Information, My.Application.Info.Title)
+    End Sub
+
+    ''' <summary>
+    ''' Buttons 11, 12 and 13 align the selected paragraphs left, centre and right.
+    ''' </summary>
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
+        RichTextBox1.SelectionAlignment = HorizontalAlignment.Left
+    End Sub
+
+    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
+        RichTextBox1.SelectionAlignment = HorizontalAlignment.Center
+    End Sub
+
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
+        RichTextBox1.SelectionAlignment = HorizontalAlignment.Right
     End Sub
 
 

@@ -35,7 +35,7 @@ Partial Public Class Form1
     Friend WithEvents ShortcutsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim a As String
         ' FormClosed runs after the form has closed, so the close cannot be stopped from here and
         ' the prompt offers only Yes or No.
@@ -130,13 +130,13 @@ Partial Public Class Form1
         RichTextBox1.Find(a)
     End Sub
 
-    Private Sub SpeakAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SpeakAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeakAllToolStripMenuItem.Click
         Dim voice As New SpVoice
         ' A long document keeps the window unresponsive until the reading finishes.
         voice.Speak(RichTextBox1.Text, SpeechVoiceSpeakFlags.SVSFDefault)
     End Sub
 
-    Private Sub SpeakSelectedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SpeakSelectedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeakSelectedToolStripMenuItem.Click
         Dim voice As New SpVoice
         voice.Speak(RichTextBox1.SelectedText, SpeechVoiceSpeakFlags.SVSFDefault)
     End Sub
@@ -151,14 +151,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub OpenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem1.Click
-
+        ToolStripButton1_Click(sender, e)
     End Sub
 
     Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
-
+        ToolStripButton2_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
 
         Dim voice As New SpVoice
         voice.Speak("OPEN", SpeechVoiceSpeakFlags.SVSFDefault)
@@ -186,7 +186,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
 
         Dim choice As New SpVoice
         choice.Speak("SAVE", SpeechVoiceSpeakFlags.SVSFDefault)
@@ -200,35 +200,35 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         RichTextBox1.Cut()
         Dim voice As New SpVoice
         voice.Speak("CUT", SpeechVoiceSpeakFlags.SVSFDefault)
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         RichTextBox1.Copy()
         Dim voice As New SpVoice
         voice.Speak("COPY", SpeechVoiceSpeakFlags.SVSFDefault)
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         RichTextBox1.Paste()
         Dim voice As New SpVoice
         voice.Speak("PASTE", SpeechVoiceSpeakFlags.SVSFDefault)
 
     End Sub
 
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         RichTextBox1.Undo()
 
     End Sub
 
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
         RichTextBox1.Redo()
     End Sub
 
-    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         ' flg is one form-wide toggle, not tied to the selection, so the spoken word follows how
         ' many times the button was clicked rather than the style of the selected text. flg1 does
         ' the same for italic.
@@ -251,7 +251,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         If flg1 = 0 Then
 
             Dim voice As New SpVoice

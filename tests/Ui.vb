@@ -2,13 +2,14 @@
 ''' Answers the modal boxes that a job opens, as a user would. Xvfb has no window manager, so the
 ''' box is the last of the open forms. Each answer is "text|button", or just "button": the text
 ''' goes into the box's first text field (in a colour dialog, the name of the colour picked), then
-''' the button with that caption is clicked.
+''' the button with that caption is clicked. Returns each box's caption and message, in order.
 ''' </summary>
 Module Ui
 
-    Sub Run(ByVal job As Action, ByVal ParamArray answers() As String)
+    Function Run(ByVal job As Action, ByVal ParamArray answers() As String) As List(Of String)
         Dim left As New Queue(Of String)(answers)
         Dim unexpected As String = Nothing
+        Dim seen As New List(Of String)
         Dim answered As Form = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
@@ -16,6 +17,8 @@ Module Ui
                 Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
                 If Not box.Modal OrElse box Is answered Then Return
                 answered = box
+                Dim message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                seen.Add(box.Text & ": " & If(message Is Nothing, "", CStr(message.GetValue(box))))
                 If left.Count = 0 Then
                     unexpected = box.Text
                     box.DialogResult = DialogResult.Cancel
@@ -23,7 +26,7 @@ Module Ui
                 End If
                 Dim parts() As String = left.Dequeue().Split("|"c)
                 If parts.Length > 1 Then
-                    Dim swatch As Panel = Find(Of Panel)(box, Function(p) p.Parent Is box)
+                    Dim swatch As Panel = Find(Of Panel)(box, Function(p) p.GetType() Is GetType(Panel) AndAlso p.Parent Is box)
                     If swatch IsNot Nothing Then
                         swatch.BackColor = Color.FromName(parts(0))
                     Else
@@ -40,7 +43,8 @@ Module Ui
         End Try
         Assert.Null(unexpected)
         Assert.Empty(left)
-    End Sub
+        Return seen
+    End Function
 
     Private Function IsField(ByVal c As Control) As Boolean
         Return TypeOf c Is TextBoxBase OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)
