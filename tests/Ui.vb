@@ -2,7 +2,8 @@
 ''' Answers the modal boxes that a job opens, as a user would. Xvfb has no window manager, so the
 ''' box is the last of the open forms. Each answer is "text|button", or just "button": the text
 ''' goes into the box's first text field (in a colour dialog, the name of the colour picked), then
-''' the button with that caption is clicked. Returns each box's caption and message, in order.
+''' the button with that caption is clicked. Returns each box's caption and message (Mono's
+''' message box keeps it in msgbox_text), in order.
 ''' </summary>
 Module Ui
 
