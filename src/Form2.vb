@@ -37,8 +37,8 @@ Public Class Form2
         ' Any exception is swallowed, and the text converted up to that point is returned.
         Try
 
-            ' The text is lower-cased before the mappings run, and again on each later pass.
-            gaby = Replace(gaby.ToLower, "",
+            ' Upper- and lower-case letters map to different Tamil letters, so the case is kept.
+            gaby = Replace(gaby, "",
                           "", 1, -1, CompareMethod.Binary)
 
             ' These pairs cannot match on the first pass, because the Latin vowels are not yet
@@ -73,9 +73,6 @@ Public Class Form2
             gaby = gaby.Replace("ன்N", "ண்")
 
             gaby = gaby.Replace("ட்h", "த்")
-            gaby = gaby.Replace("ப்h", "ப்")
-            gaby = gaby.Replace("ழ்h", "ழ்")
-            gaby = gaby.Replace("ஸ்h", "ஷ்")
 
             gaby = gaby.Replace("q", "க்")
             gaby = gaby.Replace("Q", "க்")
@@ -91,6 +88,7 @@ Public Class Form2
             gaby = gaby.Replace("க்h", "ச்")
             gaby = gaby.Replace("j", "ஜ்")
             gaby = gaby.Replace("J", "ஜ்")
+            gaby = gaby.Replace("z", "ழ்")
             gaby = gaby.Replace("z", "ஜ்")
             gaby = gaby.Replace("Z", "ஜ்")
             gaby = gaby.Replace("d", "ட்")
@@ -105,7 +103,7 @@ Public Class Form2
             gaby = gaby.Replace("b", "ப்")
             gaby = gaby.Replace("B", "ப்")
             gaby = gaby.Replace("p", "ப்")
-            gaby = gaby.Replace("p", "ப்")
+            gaby = gaby.Replace("P", "ப்")
             gaby = gaby.Replace("m", "ம்")
             gaby = gaby.Replace("M", "ம்")
             gaby = gaby.Replace("y", "ய்")
@@ -114,7 +112,6 @@ Public Class Form2
             gaby = gaby.Replace("R", "ற்")
             gaby = gaby.Replace("l", "ல்")
             gaby = gaby.Replace("L", "ள்")
-            gaby = gaby.Replace("z", "ழ்")
             gaby = gaby.Replace("v", "வ்")
             gaby = gaby.Replace("V", "வ்")
             gaby = gaby.Replace("w", "வ்")
@@ -125,6 +122,11 @@ Public Class Form2
             gaby = gaby.Replace("X", "எக்ஸ்")
             gaby = gaby.Replace("s", "ஸ்")
             gaby = gaby.Replace("S", "ஸ்")
+            ' Each of these follows the rules for its first letter, so "ph", "zh" and "sh" give
+            ' "ப்", "ழ்" and "ஷ்".
+            gaby = gaby.Replace("ப்h", "ப்")
+            gaby = gaby.Replace("ழ்h", "ழ்")
+            gaby = gaby.Replace("ஸ்h", "ஷ்")
             ' This runs after every "h" digraph rule. Moved higher, it would turn "ch" into "க்ஹ்"
             ' instead of "ச்".
             gaby = gaby.Replace("h", "ஹ்")

@@ -18,6 +18,9 @@ Public Class Form2Tests
         Assert.Equal("கா", t.TextBox2.Text)
         t.TextBox1.Text = "ai"
         Assert.Equal("ஐ", t.TextBox2.Text)
+        ' Capitals are letters of their own, and "zh" and "sh" are digraphs.
+        t.TextBox1.Text = "Lam zhaa Pasha"
+        Assert.Equal("ளம் ழா பஷ", t.TextBox2.Text)
         t.Button1.PerformClick()
         Assert.Equal("", t.TextBox1.Text & t.TextBox2.Text)
     End Sub
