@@ -35,19 +35,21 @@ Partial Public Class Form1
     Friend WithEvents ShortcutsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim a As String
-        ' FormClosed runs after the form has closed, so the close cannot be stopped from here and
-        ' the prompt offers only Yes or No.
-        If MsgBox("Do you want to save ", MsgBoxStyle.YesNo, "CipherPad 2009") = MsgBoxResult.Yes Then
+        ' FormClosing runs before the form closes: Cancel, or cancelling the save dialog, keeps
+        ' the window open with its text.
+        Dim answer As MsgBoxResult = MsgBox("Do you want to save ", MsgBoxStyle.YesNoCancel, "CipherPad 2009")
+        If answer = MsgBoxResult.Yes Then
             SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
             If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                 a = SaveFileDialog1.FileName
-                ' RichText is written whatever filter is chosen, so a .txt name still gets RTF
-                ' markup.
-                RichTextBox1.SaveFile(a, RichTextBoxStreamType.RichText)
-
+                RichTextBox1.SaveFile(a, StreamTypeOf(a))
+            Else
+                e.Cancel = True
             End If
+        ElseIf answer = MsgBoxResult.Cancel Then
+            e.Cancel = True
         End If
 
     End Sub
@@ -64,20 +66,19 @@ Partial Public Class Form1
         voice.Speak("NEW", SpeechVoiceSpeakFlags.SVSFDefault)
 
         Dim a As String
-        ' Only Yes saves. No and Cancel both reach the Else branch and clear the text.
-        If MsgBox("Do you want to save", MsgBoxStyle.YesNoCancel, "CipherPad 2009") = MsgBoxResult.Yes Then
+        ' Yes clears the text once it is saved, No clears it at once, and Cancel keeps it.
+        Dim answer As MsgBoxResult = MsgBox("Do you want to save", MsgBoxStyle.YesNoCancel, "CipherPad 2009")
+        If answer = MsgBoxResult.Yes Then
             SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
 
             If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                 a = SaveFileDialog1.FileName
-                ' PlainText drops all formatting, whatever extension is picked.
-                RichTextBox1.SaveFile(a, RichTextBoxStreamType.PlainText)
+                RichTextBox1.SaveFile(a, StreamTypeOf(a))
 
+                RichTextBox1.BackColor = Color.White
+                RichTextBox1.Clear()
             End If
-            ' The text is cleared even when the save dialog is cancelled.
-            RichTextBox1.BackColor = Color.White
-            RichTextBox1.Clear()
-        Else
+        ElseIf answer = MsgBoxResult.No Then
 
             RichTextBox1.BackColor = Color.White
             RichTextBox1.Clear()
@@ -144,9 +145,9 @@ Partial Public Class Form1
     Private Sub CustomizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeToolStripMenuItem.Click
         Dim voice As New SpVoice
         voice.Speak("CHANGE FONT", SpeechVoiceSpeakFlags.SVSFDefault)
-        FontDialog1.ShowDialog()
-        ' The dialog result is not checked, so Cancel still applies the dialog's current font.
-        RichTextBox1.SelectionFont = FontDialog1.Font
+        If FontDialog1.ShowDialog() = DialogResult.OK Then
+            RichTextBox1.SelectionFont = FontDialog1.Font
+        End If
 
     End Sub
 
@@ -172,16 +173,14 @@ Partial Public Class Form1
                 If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                     Dim a As String
                     a = SaveFileDialog1.FileName
-                    RichTextBox1.SaveFile(a, RichTextBoxStreamType.PlainText)
+                    RichTextBox1.SaveFile(a, StreamTypeOf(a))
                     b = OpenFileDialog1.FileName
-                    ' Both the save and the load use PlainText, so formatting is dropped and an
-                    ' .rtf file shows its raw markup.
-                    RichTextBox1.LoadFile(b, RichTextBoxStreamType.PlainText)
+                    RichTextBox1.LoadFile(b, StreamTypeOf(b))
 
                 End If
             Else
                 b = OpenFileDialog1.FileName
-                RichTextBox1.LoadFile(b, RichTextBoxStreamType.PlainText)
+                RichTextBox1.LoadFile(b, StreamTypeOf(b))
             End If
         End If
     End Sub
@@ -194,11 +193,18 @@ Partial Public Class Form1
         SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
             x = SaveFileDialog1.FileName
-            ' RichText is written whatever filter is chosen, so a .txt name still gets RTF markup.
-            RichTextBox1.SaveFile(x, RichTextBoxStreamType.RichText)
+            RichTextBox1.SaveFile(x, StreamTypeOf(x))
 
         End If
     End Sub
+
+    ''' <summary>
+    ''' A .rtf file is read and written as rich text, any other file as plain text.
+    ''' </summary>
+    Private Function StreamTypeOf(ByVal file As String) As RichTextBoxStreamType
+        If IO.Path.GetExtension(file).ToLower = ".rtf" Then Return RichTextBoxStreamType.RichText
+        Return RichTextBoxStreamType.PlainText
+    End Function
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         RichTextBox1.Cut()

@@ -27,6 +27,9 @@ Public Class Form1Tests
     <Fact>
     Sub NewSavesOnYesThenClears()
         f.RichTextBox1.Text = "draft"
+        Ui.Run(Sub() f.NewToolStripMenuItem1.PerformClick(), "Cancel")
+        Ui.Run(Sub() f.NewToolStripMenuItem1.PerformClick(), "Yes", "Cancel")
+        Assert.Equal("draft", f.RichTextBox1.Text)
         Dim file As String = Path.Combine(folder, "new.txt")
         Ui.Run(Sub() f.NewToolStripMenuItem1.PerformClick(), "Yes", file & "|Save")
         Assert.Equal("draft", IO.File.ReadAllText(file).TrimEnd())
@@ -44,6 +47,15 @@ Public Class Form1Tests
         Ui.Run(Sub() f.SaveToolStripMenuItem1.PerformClick(), saved & "|Save")
         Assert.StartsWith("{\rtf", IO.File.ReadAllText(saved))
         Assert.Contains("opened text", IO.File.ReadAllText(saved))
+
+        ' A .rtf file is read and written as rich text, a .txt file as plain text.
+        Dim previous As String = Path.Combine(folder, "previous.rtf")
+        Ui.Run(Sub() f.ToolStripButton1.PerformClick(), saved & "|Open", "Yes", previous & "|Save")
+        Assert.StartsWith("{\rtf", IO.File.ReadAllText(previous))
+        Assert.Equal("opened text", f.RichTextBox1.Text.TrimEnd(ControlChars.Lf))
+        Dim plain As String = Path.Combine(folder, "plain.txt")
+        Ui.Run(Sub() f.SaveToolStripMenuItem1.PerformClick(), plain & "|Save")
+        Assert.Equal("opened text", IO.File.ReadAllText(plain).TrimEnd())
     End Sub
 
     <Fact>
@@ -186,7 +198,11 @@ Public Class Form1Tests
     <Fact>
     Sub CloseAsksToSaveAndTheNextStartWelcomes()
         f.RichTextBox1.Text = "last words"
-        Dim file As String = Path.Combine(folder, "closed.txt")
+        Ui.Run(Sub() f.Close(), "Cancel")
+        Ui.Run(Sub() f.Close(), "Yes", "Cancel")
+        Assert.True(f.Visible)
+        Assert.Equal("last words", f.RichTextBox1.Text)
+        Dim file As String = Path.Combine(folder, "closed.rtf")
         Ui.Run(Sub() f.Close(), "Yes", file & "|Save")
         Assert.StartsWith("{\rtf", IO.File.ReadAllText(file))
         Assert.Contains("last words", IO.File.ReadAllText(file))
