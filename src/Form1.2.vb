@@ -11,23 +11,24 @@ Partial Public Class Form1
     ''' </summary>
     Sub fontsytle() Handles ToolStripButton10.Click
         If ToolStripButton8.CheckState = CheckState.Checked And ToolStripButton9.CheckState = CheckState.Unchecked And ToolStripButton10.CheckState = CheckState.Unchecked Then
-            ' Name and size come from the selection's font, but the style is applied to the whole
-            ' box through Font, not SelectionFont.
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold)
+            ' Name and size come from the selection's font, or from the box's font when the
+            ' selection spans more than one font and SelectionFont is Nothing. The style is
+            ' applied to the whole box through Font, not SelectionFont.
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold)
         ElseIf ToolStripButton8.CheckState = CheckState.Unchecked And ToolStripButton9.CheckState = CheckState.Checked And ToolStripButton10.CheckState = CheckState.Unchecked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic)
         ElseIf ToolStripButton8.CheckState = CheckState.Unchecked And ToolStripButton9.CheckState = CheckState.Unchecked And ToolStripButton10.CheckState = CheckState.Checked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Underline)
         ElseIf ToolStripButton8.CheckState = CheckState.Unchecked And ToolStripButton9.CheckState = CheckState.Unchecked And ToolStripButton10.CheckState = CheckState.Unchecked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         ElseIf ToolStripButton8.CheckState = CheckState.Checked And ToolStripButton9.CheckState = CheckState.Checked And ToolStripButton10.CheckState = CheckState.Unchecked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Italic)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Italic)
         ElseIf ToolStripButton8.CheckState = CheckState.Checked And ToolStripButton9.CheckState = CheckState.Unchecked And ToolStripButton10.CheckState = CheckState.Checked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Underline)
         ElseIf ToolStripButton8.CheckState = CheckState.Unchecked And ToolStripButton9.CheckState = CheckState.Checked And ToolStripButton10.CheckState = CheckState.Checked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic Or FontStyle.Underline)
         ElseIf ToolStripButton8.CheckState = CheckState.Checked And ToolStripButton9.CheckState = CheckState.Checked And ToolStripButton10.CheckState = CheckState.Checked Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
         End If
     End Sub
     Private Sub ToolStripButton15_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
@@ -59,25 +60,25 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub BoldToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoldToolStripMenuItem.Click
         If Me.RichTextBox1.Font.Style = FontStyle.Regular Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold)
 
 
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Bold Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Italic Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Italic)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Italic)
 
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Underline Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Underline)
         ElseIf Me.RichTextBox1.Font.Style = (FontStyle.Bold Or FontStyle.Italic) Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic)
         ElseIf Me.RichTextBox1.Font.Style = (FontStyle.Italic Or FontStyle.Underline) Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
 
         ElseIf Me.RichTextBox1.Font.Style = (FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline) Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic Or FontStyle.Underline)
         ElseIf Me.RichTextBox1.Font.Style = (FontStyle.Bold Or FontStyle.Underline) Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Underline)
         End If
 
     End Sub
@@ -95,13 +96,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ItalicToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItalicToolStripMenuItem.Click
         If Me.RichTextBox1.Font.Style = FontStyle.Regular Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Bold Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Italic)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Italic)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Italic Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Underline Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic Or FontStyle.Underline)
         End If
     End Sub
 
@@ -111,13 +112,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub UnderlineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnderlineToolStripMenuItem.Click
         If Me.RichTextBox1.Font.Style = FontStyle.Regular Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Underline)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Bold Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Bold Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Underline)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Italic Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Italic Or FontStyle.Underline)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic Or FontStyle.Underline)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Underline Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         End If
     End Sub
 
@@ -128,13 +129,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub RegularToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegularToolStripMenuItem.Click
         If Me.RichTextBox1.Font.Style = FontStyle.Regular Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Bold Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Italic Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         ElseIf Me.RichTextBox1.Font.Style = FontStyle.Underline Then
-            RichTextBox1.Font = New Font(RichTextBox1.SelectionFont.Name, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         End If
     End Sub
 

@@ -235,41 +235,41 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
-        ' flg is one form-wide toggle, not tied to the selection, so the spoken word follows how
-        ' many times the button was clicked rather than the style of the selected text. flg1 does
-        ' the same for italic.
+        ' flg follows the selected text, so bold is turned on or off and the other styles stay.
+        ' SelectionFont is Nothing when the selection spans more than one font: the box's font
+        ' stands in for it then. flg1 does the same for italic.
+        Dim current As Font = If(RichTextBox1.SelectionFont, RichTextBox1.Font)
+        flg = If(current.Bold, 1, 0)
         If flg = 0 Then
 
             Dim voice As New SpVoice
             voice.Speak("BOLD", SpeechVoiceSpeakFlags.SVSFDefault)
-            ' New Font(prototype, style) replaces the whole style, so turning bold on drops italic
-            ' and underline. SelectionFont is Nothing when the selection spans more than one font.
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Bold)
+            RichTextBox1.SelectionFont = New Font(current, current.Style Or FontStyle.Bold)
             flg = 1
 
         Else
             Dim voice As New SpVoice
             voice.Speak("REGULAR", SpeechVoiceSpeakFlags.SVSFDefault)
-            ' Regular clears italic as well as bold, but flg1 is left unchanged.
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Regular)
+            RichTextBox1.SelectionFont = New Font(current, current.Style And Not FontStyle.Bold)
             flg = 0
 
         End If
     End Sub
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        Dim current As Font = If(RichTextBox1.SelectionFont, RichTextBox1.Font)
+        flg1 = If(current.Italic, 1, 0)
         If flg1 = 0 Then
 
             Dim voice As New SpVoice
             voice.Speak("ITALIC", SpeechVoiceSpeakFlags.SVSFDefault)
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Italic)
+            RichTextBox1.SelectionFont = New Font(current, current.Style Or FontStyle.Italic)
             flg1 = 1
 
         Else
             Dim voice As New SpVoice
             voice.Speak("REGULAR", SpeechVoiceSpeakFlags.SVSFDefault)
-            ' Regular clears bold as well, but flg is left unchanged.
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont, FontStyle.Regular)
+            RichTextBox1.SelectionFont = New Font(current, current.Style And Not FontStyle.Italic)
             flg1 = 0
 
         End If

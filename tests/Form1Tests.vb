@@ -120,15 +120,18 @@ Public Class Form1Tests
     <Fact>
     Sub BoldAndItalicButtonsToggleTheSelection()
         f.RichTextBox1.Text = "styled"
+        f.RichTextBox1.Font = New Font(f.RichTextBox1.Font, FontStyle.Regular)
         f.RichTextBox1.SelectAll()
         f.ToolStripButton8.PerformClick()
         Assert.Equal(FontStyle.Bold, f.RichTextBox1.SelectionFont.Style)
+        f.ToolStripButton9.PerformClick()
+        Assert.Equal(FontStyle.Bold Or FontStyle.Italic, f.RichTextBox1.SelectionFont.Style)
         f.ToolStripButton8.PerformClick()
-        Assert.Equal(FontStyle.Regular, f.RichTextBox1.SelectionFont.Style)
+        Assert.Equal(FontStyle.Italic, f.RichTextBox1.SelectionFont.Style)
+        ' Each button follows the style of the text selected now, not its own last click.
+        f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font, FontStyle.Regular)
         f.ToolStripButton9.PerformClick()
         Assert.Equal(FontStyle.Italic, f.RichTextBox1.SelectionFont.Style)
-        f.ToolStripButton9.PerformClick()
-        Assert.Equal(FontStyle.Regular, f.RichTextBox1.SelectionFont.Style)
     End Sub
 
     <Fact>
