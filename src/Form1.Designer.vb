@@ -42,7 +42,7 @@ Partial Class Form1
         Me.SpeechToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SpeakAllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SpeakSelectedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TranslatorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.InsertToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MailToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ConvertToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -84,7 +84,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.FormatToolStripMenuItem, Me.SpeechToolStripMenuItem, Me.MarToolStripMenuItem, Me.InsertToolStripMenuItem, Me.MailToolStripMenuItem, Me.ConvertToolStripMenuItem, Me.HelpToolStripMenuItem, Me.AboutToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.FormatToolStripMenuItem, Me.SpeechToolStripMenuItem, Me.TranslatorToolStripMenuItem, Me.InsertToolStripMenuItem, Me.MailToolStripMenuItem, Me.ConvertToolStripMenuItem, Me.HelpToolStripMenuItem, Me.AboutToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(784, 24)
@@ -215,10 +215,10 @@ Partial Class Form1
         Me.SpeakSelectedToolStripMenuItem.Name = "SpeakSelectedToolStripMenuItem"
         Me.SpeakSelectedToolStripMenuItem.Text = "Speak &Selected"
         '
-        'MarToolStripMenuItem
+        'TranslatorToolStripMenuItem
         '
-        Me.MarToolStripMenuItem.Name = "MarToolStripMenuItem"
-        Me.MarToolStripMenuItem.Text = "&Translator"
+        Me.TranslatorToolStripMenuItem.Name = "TranslatorToolStripMenuItem"
+        Me.TranslatorToolStripMenuItem.Text = "&Translator"
         '
         'InsertToolStripMenuItem
         '
@@ -433,7 +433,7 @@ Partial Class Form1
     Friend WithEvents SpeechToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SpeakAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SpeakSelectedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TranslatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InsertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConvertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' Underline. All eight Checked/Unchecked combinations are listed, so each yields exactly one
     ''' style. If any button is Indeterminate, no branch matches and the font stays as it is.
     ''' </summary>
-    Sub fontsytle() Handles ToolStripButton10.Click
+    Sub ApplyFontStyle() Handles ToolStripButton10.Click
         If ToolStripButton8.CheckState = CheckState.Checked And ToolStripButton9.CheckState = CheckState.Unchecked And ToolStripButton10.CheckState = CheckState.Unchecked Then
             ' Name and size come from the selection's font, or from the box's font when the
             ' selection spans more than one font and SelectionFont is Nothing. The style is
@@ -31,7 +31,7 @@ Partial Public Class Form1
             RichTextBox1.Font = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).Name, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
         End If
     End Sub
-    Private Sub ToolStripButton15_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
+    Private Sub ToolStripButton15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
         ' Any error skips to the next statement, so a failed read or assignment never interrupts
         ' the user.
         On Error Resume Next
@@ -43,7 +43,7 @@ Partial Public Class Form1
         RichTextBox1.SelectionColor = ColorDialog1.Color
     End Sub
 
-    Private Sub ToolStripButton14_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
+    Private Sub ToolStripButton14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
         ' Any error skips to the next statement, so a failed read or assignment never interrupts
         ' the user.
         On Error Resume Next
@@ -143,7 +143,7 @@ Partial Public Class Form1
     ''' SVSFDefault speaks synchronously, so the UI thread waits until the phrase ends. A new voice
     ''' is created on every click.
     ''' </summary>
-    Private Sub MarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarToolStripMenuItem.Click
+    Private Sub TranslatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TranslatorToolStripMenuItem.Click
         Dim OBJSpeech As New SpeechLib.SpVoice
         OBJSpeech.Speak("Translator", SpeechLib.SpeechVoiceSpeakFlags.SVSFDefault)
         Form2.Show()

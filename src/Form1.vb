@@ -187,8 +187,8 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
 
-        Dim choice As New SpVoice
-        choice.Speak("SAVE", SpeechVoiceSpeakFlags.SVSFDefault)
+        Dim voice As New SpVoice
+        voice.Speak("SAVE", SpeechVoiceSpeakFlags.SVSFDefault)
         Dim x As String
         SaveFileDialog1.Filter = "word files|*.rtf|text files|*.txt"
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then

@@ -6,7 +6,7 @@ Public Class Form2Tests
     Private ReadOnly f As speech2.Form1 = speech2.My.MyProject.Forms.Form1
 
     Private Function Translator() As speech2.Form2
-        f.MarToolStripMenuItem.PerformClick()
+        f.TranslatorToolStripMenuItem.PerformClick()
         Return speech2.My.MyProject.Forms.Form2
     End Function
 
