@@ -1,7 +1,7 @@
 Public Class Decrypt
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim StrDataInTextBox1 As String = MessageTransposition(TextBox1.Text, 0)
+        Dim StrDataInTextBox1 As String = MessageTransposition(TextBox1.Text, False)
         Dim FK = ""
         Dim SK = ""
         Dim LN As Integer = StrDataInTextBox1.Length
@@ -54,7 +54,7 @@ Public Class Decrypt
                 Exit Sub
             Else
                 s = MsgBox("Please enter the Correct key to open the document", MsgBoxStyle.OkCancel, "CipherPad")
-                If s = 1 Then
+                If s = MsgBoxResult.Ok Then
 
                 Else
                     Exit Do
