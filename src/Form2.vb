@@ -16,9 +16,9 @@ Public Class Form2
             ' and "ஆ" on the second.
             TextBox2.Text = convert(TextBox2.Text)
             TextBox2.Text = convert(TextBox2.Text)
-            ' convert1 must run after the pairs are merged. "kaa" reaches it as "க்ஆ" and becomes
-            ' "கா", while an unmerged "க்அஅ" would give "கஅ".
-            TextBox2.Text = convert1(TextBox2.Text)
+            ' JoinSyllables must run after the pairs are merged. "kaa" reaches it as "க்ஆ" and
+            ' becomes "கா", while an unmerged "க்அஅ" would give "கஅ".
+            TextBox2.Text = JoinSyllables(TextBox2.Text)
 
         End If
 
@@ -37,10 +37,6 @@ Public Class Form2
         ' Any exception is swallowed, and the text converted up to that point is returned.
         Try
 
-            ' Upper- and lower-case letters map to different Tamil letters, so the case is kept.
-            gaby = Replace(gaby, "",
-                          "", 1, -1, CompareMethod.Binary)
-
             ' These pairs cannot match on the first pass, because the Latin vowels are not yet
             ' Tamil. They join two vowels made by an earlier pass, e.g. "ai" -> "அஇ" -> "ஐ".
             gaby = gaby.Replace("அஅ", "ஆ") 'ஆ is the substitute made to avoid conversion
@@ -54,7 +50,6 @@ Public Class Form2
 
 
             gaby = gaby.Replace("a", "அ")
-            gaby = gaby.Replace("A", "ஆ")
             gaby = gaby.Replace("A", "ஆ")
             gaby = gaby.Replace("i", "இ")
             gaby = gaby.Replace("I", "ஈ")
@@ -130,7 +125,7 @@ Public Class Form2
             ' This runs after every "h" digraph rule. Moved higher, it would turn "ch" into "க்ஹ்"
             ' instead of "ச்".
             gaby = gaby.Replace("h", "ஹ்")
-            ' convert1 joins a "ஃ" that follows a consonant, e.g. "kf" -> "க்ஃப்" -> "கஃப்".
+            ' JoinSyllables joins a "ஃ" that follows a consonant, e.g. "kf" -> "க்ஃப்" -> "கஃப்".
             gaby = gaby.Replace("f", "ஃப்")
             gaby = gaby.Replace("F", "ஃப்")
         Catch
@@ -163,7 +158,7 @@ Public Class Form2
     ''' Joins a consonant with pulli and the independent vowel after it into one syllable, e.g.
     ''' "ம்அ" -&gt; "ம" and "ம்இ" -&gt; "மி". A consonant with no vowel after it keeps its pulli.
     ''' </summary>
-    Function convert1(ByVal gaby As String) As String
+    Function JoinSyllables(ByVal gaby As String) As String
 
         gaby = gaby.Replace("க்அ", "க")
         gaby = gaby.Replace("க்ஆ", "கா")
